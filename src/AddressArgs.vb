@@ -1,0 +1,5 @@
+Public Class AddressArgs
+    Inherits EventArgs
+
+    Public Property ChosenAddress As MinoLix.Web.BusinessObjects.UserInformation
+End Class
