@@ -7,7 +7,7 @@ Partial Class Controls_ValidateAddressPopupMobile
     Public Event SelectionMade As EventHandler
 
     Public Sub ShowPopup(ByVal addressA As MinoLix.Web.BusinessObjects.UserInformation, ByVal addressB As MinoLix.Web.BusinessObjects.UserInformation)
-        If addressA Is Nothing = False Then
+        If addressA IsNot Nothing Then
             ' Both addresses are kept in ViewState so the button postbacks can return them, so
             ' UserInformation must be serializable. Nothing is shown when addressA is Nothing.
             ViewState("addressa") = addressA
